@@ -18,6 +18,10 @@ Public Class BOX
     Dim DES As New TripleDESCryptoServiceProvider
     Dim MD5 As New MD5CryptoServiceProvider
     Dim Unknown = EXCLUDEN()
+    ' Stands where BOX's own texts are kept hidden: a fixed text that reveals nothing.
+    Private Shared Function EXCLUDEN() As String
+        Return "~~"
+    End Function
     Private Function F_GetU() As String
         Dim U = ""
         Dim PSI As New ProcessStartInfo("powershell")

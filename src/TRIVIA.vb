@@ -15,6 +15,7 @@ Public Class TRIVIA
     Public QuestionSeconds As Integer = 0
     Dim TriviaXML = WELCOME.WebsiteSSL & "Trivia.xml"
     Dim DateTime_Today = ""
+    Dim Beep_File = "-"
     Dim TriviaQ As New TriviaQ.TriviaQ_DLL
     Dim TriviaC As New TriviaC.TriviaC_DLL
     Dim TriviaS As New TriviaS.TriviaS_DLL
@@ -55,7 +56,7 @@ Public Class TRIVIA
             CStr(row.Item(4).ToString())})
         Next
         ' The same FileVersion text is compared in the update check and sent when publishing.
-        Me.Text = WELCOME.Title & " - " & FileVersionInfo.GetVersionInfo(System.Diagnostics.Process.GetCurrentProcess.MainModule.FileName).FileVersion
+        Me.Text = WELCOME.Title & " - " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
     End Sub
 
     '**********************************************************************************************************************************************
@@ -791,7 +792,7 @@ Public Class TRIVIA
         If TRIVIA_VER <> "---" And TRIVIA_VER <> "-----" Then
             ' This is exact text equality with the running FileVersion. Any difference, older or
             ' newer, is offered as a new version.
-            If TRIVIA_VER <> FileVersionInfo.GetVersionInfo(System.Diagnostics.Process.GetCurrentProcess.MainModule.FileName).FileVersion.ToString Then
+            If TRIVIA_VER <> FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion.ToString Then
                 If (MsgBox("Nueva versión disponible: " & TRIVIA_VER & vbCrLf & _
                            "Novedades: " & TRIVIA_LINES & vbCrLf & _
                            "Arreglos: " & TRIVIA_FIXES & vbCrLf & vbCrLf & _
@@ -930,7 +931,7 @@ Public Class TRIVIA
                     If (MsgBox(row.Cells(1).Value & vbCrLf & vbCrLf & _
                         "¿Estás de acuerdo en Publicar tu puntaje? Puedes cancelar la acción en cualquier momento.", MsgBoxStyle.YesNo, "Formulario de Control para " & WELCOME.Title & "") = MsgBoxResult.Yes) Then
                         ' The opponent count sent is Players − 1.
-                        If F_Publish(row.Cells(1).Value.ToString, Int32.Parse(row.Cells(3).Value), Int32.Parse(row.Cells(4).Value), (Players - 1), Int32.Parse(row.Cells(2).Value), FileVersionInfo.GetVersionInfo(System.Diagnostics.Process.GetCurrentProcess.MainModule.FileName).FileVersion.ToString) = True Then
+                        If F_Publish(row.Cells(1).Value.ToString, Int32.Parse(row.Cells(3).Value), Int32.Parse(row.Cells(4).Value), (Players - 1), Int32.Parse(row.Cells(2).Value), FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion.ToString) = True Then
                             MsgBox(row.Cells(1).Value & vbCrLf & vbCrLf & _
                                    "La información ha sido publicada correctamente", MsgBoxStyle.OkOnly, "Formulario de Control para " & WELCOME.Title & "")
                         Else

@@ -3,6 +3,7 @@ Imports System.Text
 Imports System.IO
 Public Class WELCOME
     Public Title = "Trivia"
+    Public ProgramaXML = "Trivia/Preguntas.xml"
     Dim ConfigData_File As StreamWriter
     Dim utf8WithoutBom As New UTF8Encoding(False)
     Private DES As New TripleDESCryptoServiceProvider
@@ -145,7 +146,7 @@ Public Class WELCOME
             End If
         End If
 
-        ControlBox = False : Text = Title & " - " & FileVersionInfo.GetVersionInfo(Process.GetCurrentProcess.MainModule.FileName).FileVersion
+        ControlBox = False : Text = Title & " - " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
     End Sub
     Private Sub PictureBox_Entrar_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox_Entrar.Click
         TriviaS.F_Stop() : TriviaS.F_Beep()

@@ -1,0 +1,82 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Runs the real program in this process as `mono Trivia.exe` runs it from its folder: its VB application
+' framework (WELCOME first) on a thread of its own. A test acts on the shown forms as a player would, from
+' outside, and answers the message boxes itself.
+Public Class Programa
+    Implements IDisposable
+
+    Public Shared ReadOnly Carpeta As String = GetType(Programa).Assembly.GetCustomAttributes(Of AssemblyMetadataAttribute)().First(Function(a) a.Key = "Programa").Value
+    Public Const Sonido = "/tmp/trivia-sound.raw"
+    Private ReadOnly Hilo As Threading.Thread
+
+    Public Sub New(Optional Desde As String = Nothing)
+        Environment.CurrentDirectory = If(Desde, Carpeta)
+        Hilo = New Threading.Thread(Sub() Global.Trivia.My.MyProject.Application.Run(New String() {}))
+        Hilo.SetApartmentState(Threading.ApartmentState.STA)
+        Hilo.Start()
+    End Sub
+
+    ' Whether the program ends within the given seconds.
+    Public Function Termina(Optional Segundos As Integer = 10) As Boolean
+        Return Hilo.Join(Segundos * 1000)
+    End Function
+
+    Public Shared Sub Esperar(Condicion As Func(Of Boolean), Optional Segundos As Integer = 10)
+        Dim Limite = Date.Now.AddSeconds(Segundos)
+        Do Until Condicion()
+            If Date.Now > Limite Then Throw New TimeoutException("La condición no se cumplió a tiempo")
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    Private Shared Function Abiertas() As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form)().Where(Function(f) Not f.IsDisposed AndAlso f.Visible).ToList()
+    End Function
+
+    ' The shown form of the given type, once it is there.
+    Public Function Forma(Of T As Form)(Optional Segundos As Integer = 10) As T
+        Dim Encontrada As T = Nothing
+        Esperar(Function()
+                    Encontrada = Abiertas().OfType(Of T)().FirstOrDefault()
+                    Return Encontrada IsNot Nothing
+                End Function, Segundos)
+        Return Encontrada
+    End Function
+
+    ' Runs an action on the program's thread and waits for it.
+    Public Function EnPrograma(Of R)(Forma As Form, Accion As Func(Of R)) As R
+        Return CType(Forma.Invoke(Accion), R)
+    End Function
+
+    ' Clicks a control as the mouse would; the program goes on with it while the test waits.
+    Public Sub Clic(Control As Control)
+        Control.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Control, {EventArgs.Empty})))
+    End Sub
+
+    ' Types a text into a box and presses Enter.
+    Public Sub Escribir(Caja As TextBox, Texto As String)
+        Caja.Invoke(New Action(Sub() Caja.Text = Texto))
+        Caja.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnPreviewKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Caja, {New PreviewKeyDownEventArgs(Keys.Enter)})))
+    End Sub
+
+    ' Waits for a message box, answers it, and returns its title and text as "title | text".
+    Public Function Mensaje(Respuesta As DialogResult, Optional Segundos As Integer = 10) As String
+        Dim Caja As Form = Nothing
+        Esperar(Function()
+                    Caja = Abiertas().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                    Return Caja IsNot Nothing
+                End Function, Segundos)
+        Dim Texto = EnPrograma(Caja, Function() Caja.Text & " | " & CStr(Caja.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Caja)))
+        Dim Boton = EnPrograma(Caja, Function() Caja.Controls.OfType(Of Button)().First(Function(b) b.Text = Respuesta.ToString()))
+        Boton.BeginInvoke(New Action(AddressOf Boton.PerformClick))
+        Esperar(Function() Caja.IsDisposed OrElse Not Caja.Visible)
+        Return Texto
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Hilo.Join(0) Then Return
+        Hilo.Abort()
+        Hilo.Join(5000)
+    End Sub
+End Class
