@@ -164,7 +164,7 @@ Public Class BOX
             End If
         End If
         ' --------------------------------------------------------------
-        If Me.Text.Contains(EXCLUDEN()) Then
+        If Me.Text.Contains(EXCLUDEN()) Or TextBox_Nombre.Visible Then
             If TextBox_Nombre.Text <> "" Then
                 TRIVIA.DataGridView_Jugadores.Rows.Add(TRIVIA.PlayerNumberWrite, TextBox_Nombre.Text, TRIVIA.PlayerPuntaje)
             Else

@@ -177,6 +177,8 @@ Public Class TRIVIA
     '16. - Activamos la Propiedad VISIBLE de PictureBox_Iniciar
     '**********************************************************************************************************************************************
     Private Sub PictureBox_Jugar_Click(sender As Object, e As EventArgs) Handles PictureBox_Jugar.Click
+        ' Under Mono the clicked picture keeps the mouse until its handler returns, so BOX would get no clicks.
+        PictureBox_Jugar.Capture = False
         TriviaS.F_Beep(Beep_File)
         PictureBox_Jugar.Visible = False
         PictureBox_Reiniciar.Visible = True
@@ -414,6 +416,7 @@ Public Class TRIVIA
     '22. - Si se ha reiniciado el programa, cerramos el Formulario Principal y llamamos el Formulario WELCOME
     '**********************************************************************************************************************************************
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox_Iniciar.Click
+        PictureBox_Iniciar.Capture = False
         TriviaS.F_Beep(Beep_File)
         PictureBox_Iniciar.Visible = False
         ' Each round asks every player one question, so Questions is the number of rounds.

@@ -45,18 +45,23 @@ Public Class Programa
     End Function
 
     ' Runs an action on the program's thread and waits for it.
-    Public Function EnPrograma(Of R)(Forma As Form, Accion As Func(Of R)) As R
-        Return CType(Forma.Invoke(Accion), R)
+    Public Function EnPrograma(Of R)(Control As Control, Accion As Func(Of R)) As R
+        Return CType(Control.Invoke(Accion), R)
     End Function
 
-    ' Clicks a control as the mouse would; the program goes on with it while the test waits.
+    ' Clicks a control with the mouse, on the display the program shows on.
     Public Sub Clic(Control As Control)
-        Control.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Control, {EventArgs.Empty})))
+        Dim Centro = EnPrograma(Control, Function() Control.PointToScreen(New Point(Control.Width \ 2, Control.Height \ 2)))
+        Process.Start("xdotool", $"mousemove {Centro.X - 1} {Centro.Y} sleep 0.3 mousemove {Centro.X} {Centro.Y} sleep 0.2 click 1").WaitForExit()
     End Sub
 
-    ' Types a text into a box and presses Enter.
     Public Sub Escribir(Caja As TextBox, Texto As String)
         Caja.Invoke(New Action(Sub() Caja.Text = Texto))
+    End Sub
+
+    ' Presses Enter in a box. Mono does not raise PreviewKeyDown inside the program's DoEvents waits, so the
+    ' test raises it as Windows would.
+    Public Sub Enter(Caja As TextBox)
         Caja.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnPreviewKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Caja, {New PreviewKeyDownEventArgs(Keys.Enter)})))
     End Sub
 
@@ -76,6 +81,10 @@ Public Class Programa
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Hilo.Join(0) Then Return
+        For Each F In Abiertas()
+            F.BeginInvoke(New Action(AddressOf F.Dispose))
+        Next
+        Esperar(Function() Abiertas().Count = 0)
         Hilo.Abort()
         Hilo.Join(5000)
     End Sub
