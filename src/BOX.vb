@@ -117,7 +117,7 @@ Public Class BOX
         If Me.Text.Contains(EXCLUDEN()) Then
             TriviaS.F_Bad(EXCLUDEN())
         End If
-        If Me.Text.Contains(EXCLUDEN()) Then
+        If Me.Text.Contains(EXCLUDEN()) Or ProgressBar_Download.Visible Then
             F_Download()
         End If
         ' --------------------------------------------------------------

@@ -821,8 +821,8 @@ Public Class TRIVIA
             End If
         Else
             ' Today's date is formatted and parsed back to drop the time of day, so the difference
-            ' is a whole number of days. WELCOME.DateTime_Version must be in yyyy-MM-dd form or
-            ' ParseExact throws. Nothing here catches that.
+            ' is a whole number of days. WELCOME.DateTime_Version is in the yyyy-MM-dd form that
+            ' ParseExact reads.
             DateTime_Today = DateTime.Now.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
             Dim date1 As Date = DateTime.ParseExact(WELCOME.DateTime_Version, "yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
             Dim date2 As Date = DateTime.ParseExact(DateTime_Today, "yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)

@@ -12,7 +12,7 @@ Public Class WELCOME
     Public Wait_Stop = False
     Dim Wait_Running = False
     Dim Questions_Total = ""
-    Public WebsiteSSL = "https://trivia.example"
+    Public WebsiteSSL = If(Environment.GetEnvironmentVariable("TRIVIA_WEBSITE"), "https://trivia.example/")
     Dim TriviaC_File = "Trivia/DLLs/TriviaC.dll"
     Dim TriviaC_Version = "1.0.0.3"
     Dim TriviaC As New TriviaC.TriviaC_DLL()
@@ -23,7 +23,7 @@ Public Class WELCOME
     Dim TriviaS_Version = "1.0.0.12"
     Dim TriviaS As New TriviaS.TriviaS_DLL()
     Public Fecha_Version = "Trivia"
-    Public DateTime_Version = "../../2020"
+    Public DateTime_Version = "2020-01-01"
     Dim TriviaLicense = "Trivia"
     Private Function F_GetU() As String
         Dim strvolserial As String = ""

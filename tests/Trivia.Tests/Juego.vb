@@ -1,13 +1,13 @@
 ' Jobs 4, 5, 7 and 8: the game's set-up, the game, Reiniciar and Salir on the board.
 Public Class Juego
 
-    Private Shared Function Entrar(P As Programa) As Global.Trivia.TRIVIA
+    Friend Shared Function Entrar(P As Programa) As Global.Trivia.TRIVIA
         P.Clic(P.Forma(Of Global.Trivia.WELCOME)().PictureBox_Entrar)
         Return P.Forma(Of Global.Trivia.TRIVIA)()
     End Function
 
     ' Answers the open BOX, after typing into the given field, with its Continuar or Si, and waits for it to close.
-    Private Shared Function Responder(P As Programa, Optional Campo As Func(Of Global.Trivia.BOX, TextBox) = Nothing, Optional Texto As String = Nothing, Optional Segundos As Integer = 10) As String
+    Friend Shared Function Responder(P As Programa, Optional Campo As Func(Of Global.Trivia.BOX, TextBox) = Nothing, Optional Texto As String = Nothing, Optional Segundos As Integer = 10) As String
         Dim Box = P.Forma(Of Global.Trivia.BOX)(Segundos)
         Dim Titulo = P.EnPrograma(Box, Function() Box.Text)
         If Campo IsNot Nothing Then P.Escribir(Campo(Box), Texto)
@@ -17,7 +17,7 @@ Public Class Juego
     End Function
 
     ' Jugar: players, questions, seconds and each name.
-    Private Shared Sub Preparar(P As Programa, Tablero As Global.Trivia.TRIVIA, Preguntas As Integer, ParamArray Nombres() As String)
+    Friend Shared Sub Preparar(P As Programa, Tablero As Global.Trivia.TRIVIA, Preguntas As Integer, ParamArray Nombres() As String)
         P.Clic(Tablero.PictureBox_Jugar)
         Responder(P, Function(B) B.TextBox_Jugadores, CStr(Nombres.Length))
         Responder(P, Function(B) B.TextBox_Preguntas, CStr(Preguntas))
@@ -28,19 +28,19 @@ Public Class Juego
         Programa.Esperar(Function() P.EnPrograma(Tablero, Function() Tablero.PictureBox_Iniciar.Visible))
     End Sub
 
-    Private Shared Function Grilla(P As Programa, Tablero As Global.Trivia.TRIVIA) As String()
+    Friend Shared Function Grilla(P As Programa, Tablero As Global.Trivia.TRIVIA) As String()
         Return P.EnPrograma(Tablero, Function() Tablero.DataGridView_Jugadores.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells("Jugadores").Value & " " & R.Cells("Puntaje").Value)).ToArray())
     End Function
 
     ' A shipped question's answers, the right one first, as TriviaQ reads them.
-    Private Shared Function Respuestas(Pregunta As String) As String()
+    Friend Shared Function Respuestas(Pregunta As String) As String()
         Dim TriviaQ As New Global.TriviaQ.TriviaQ_DLL()
         TriviaQ.F_TablaPreguntas(IO.Path.Combine(Programa.Carpeta, "Trivia/Preguntas.xml"))
         Return TriviaQ.Tabla1_Preguntas.Select().First(Function(R) CStr(R(0)) = Pregunta).ItemArray.Skip(1).Select(Function(O) CStr(O)).ToArray()
     End Function
 
     ' Waits for the turn's question and checks the right answer, a wrong one, or none; returns the result notice's title.
-    Private Shared Function Contestar(P As Programa, Tablero As Global.Trivia.TRIVIA, Bien As Boolean?) As String
+    Friend Shared Function Contestar(P As Programa, Tablero As Global.Trivia.TRIVIA, Bien As Boolean?) As String
         Assert.StartsWith("El Turno es de: ", Responder(P))
         Programa.Esperar(Function() P.EnPrograma(Tablero, Function() Tablero.Label_Timer.Visible))
         Dim Casillas = {Tablero.CheckBox_Respuesta1, Tablero.CheckBox_Respuesta2, Tablero.CheckBox_Respuesta3, Tablero.CheckBox_Respuesta4}

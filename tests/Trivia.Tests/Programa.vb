@@ -55,6 +55,11 @@ Public Class Programa
         Process.Start("xdotool", $"mousemove {Centro.X - 1} {Centro.Y} sleep 0.3 mousemove {Centro.X} {Centro.Y} sleep 0.2 click 1").WaitForExit()
     End Sub
 
+    Public Sub Clic(Opcion As ToolStripItem)
+        Dim Centro = EnPrograma(Opcion.Owner, Function() Opcion.Owner.PointToScreen(New Point(Opcion.Bounds.X + Opcion.Width \ 2, Opcion.Bounds.Y + Opcion.Height \ 2)))
+        Process.Start("xdotool", $"mousemove {Centro.X - 1} {Centro.Y} sleep 0.3 mousemove {Centro.X} {Centro.Y} sleep 0.2 click 1").WaitForExit()
+    End Sub
+
     Public Sub Escribir(Caja As TextBox, Texto As String)
         Caja.Invoke(New Action(Sub() Caja.Text = Texto))
     End Sub
