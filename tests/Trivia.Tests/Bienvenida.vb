@@ -60,12 +60,10 @@ Public Class Bienvenida
         Using P As New Programa()
             Dim Welcome = P.Forma(Of Global.Trivia.WELCOME)()
             P.Clic(Welcome.PictureBox_Entrar)
-            Dim Juego = P.Forma(Of Global.Trivia.TRIVIA)()
+            Dim Tablero = P.Forma(Of Global.Trivia.TRIVIA)()
             Programa.Esperar(Function() Welcome.IsDisposed)
             Assert.False(P.Termina(1))
-            P.Clic(Juego.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Juego.Salir(P, Tablero)
         End Using
     End Sub
 End Class

@@ -28,6 +28,22 @@ Public Class Juego
         Programa.Esperar(Function() P.EnPrograma(Tablero, Function() Tablero.PictureBox_Iniciar.Visible))
     End Sub
 
+    ' Salir on the board, answered Yes, ends the program.
+    Friend Shared Sub Salir(P As Programa, Tablero As Global.Trivia.TRIVIA)
+        P.Clic(Tablero.PictureBox_Salir)
+        P.Mensaje(DialogResult.Yes)
+        Assert.True(P.Termina())
+    End Sub
+
+    ' Enters, sets up one question for the named players, and starts the game's only round.
+    Friend Shared Function Iniciar(P As Programa, ParamArray Nombres() As String) As Global.Trivia.TRIVIA
+        Dim Tablero = Entrar(P)
+        Preparar(P, Tablero, 1, Nombres)
+        P.Clic(Tablero.PictureBox_Iniciar)
+        Assert.Equal("Ronda No. 1 de 1 - Trivia", Responder(P))
+        Return Tablero
+    End Function
+
     Friend Shared Function Grilla(P As Programa, Tablero As Global.Trivia.TRIVIA) As String()
         Return P.EnPrograma(Tablero, Function() Tablero.DataGridView_Jugadores.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells("Jugadores").Value & " " & R.Cells("Puntaje").Value)).ToArray())
     End Function
@@ -54,19 +70,14 @@ Public Class Juego
     <Fact>
     Public Sub Iniciar_PuntuaOrdenaYColoreaAlGanador()
         Using P As New Programa()
-            Dim Tablero = Entrar(P)
-            Preparar(P, Tablero, 1, "Ana", "Beto")
-            P.Clic(Tablero.PictureBox_Iniciar)
-            Assert.Equal("Ronda No. 1 de 1 - Trivia", Responder(P))
+            Dim Tablero = Iniciar(P, "Ana", "Beto")
             Assert.Equal("Ana no responde correctamente - Trivia", Contestar(P, Tablero, False))
             Assert.Equal("Beto responde correctamente - Trivia", Contestar(P, Tablero, True))
             Assert.Equal("Formulario de Control para Trivia | Beto" & vbCrLf & vbCrLf & "¿Estás de acuerdo en Publicar tu puntaje? Puedes cancelar la acción en cualquier momento.", P.Mensaje(DialogResult.No))
             Assert.Equal({"Beto 2", "Ana -1"}, Grilla(P, Tablero))
             Assert.Equal("¡¡¡ GANA EL JUGADOR QUE OBTENGA MÁS PUNTOS !!!", P.EnPrograma(Tablero, Function() Tablero.Label_Pregunta.Text))
             Assert.Equal({Color.GreenYellow, Color.White}, P.EnPrograma(Tablero, Function() Tablero.DataGridView_Jugadores.Rows.Cast(Of DataGridViewRow)().Select(Function(R) R.Cells(1).InheritedStyle.ForeColor).ToArray()))
-            P.Clic(Tablero.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Salir(P, Tablero)
         End Using
     End Sub
 
@@ -76,25 +87,18 @@ Public Class Juego
             Dim Tablero = Entrar(P)
             Preparar(P, Tablero, 2, "Ana", "Beto")
             Assert.Equal({"Ana 0", "Beto 0"}, Grilla(P, Tablero))
-            P.Clic(Tablero.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Salir(P, Tablero)
         End Using
     End Sub
 
     <Fact>
     Public Sub Iniciar_SinRespuestaRestaDosYNadieGana()
         Using P As New Programa()
-            Dim Tablero = Entrar(P)
-            Preparar(P, Tablero, 1, "Ana")
-            P.Clic(Tablero.PictureBox_Iniciar)
-            Responder(P)
+            Dim Tablero = Iniciar(P, "Ana")
             Assert.Equal("Ana no respondió - Trivia", Contestar(P, Tablero, Nothing))
             Programa.Esperar(Function() P.EnPrograma(Tablero, Function() Tablero.Label_Pregunta.Text) = "NO GANA EL JUGADOR0 CON MENOS DE CERO PUNTOS !!!")
             Assert.Equal({"Ana -2"}, Grilla(P, Tablero))
-            P.Clic(Tablero.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Salir(P, Tablero)
         End Using
     End Sub
 
@@ -127,9 +131,7 @@ Public Class Juego
             Next
             Responder(P, Function(B) B.TextBox_Nombre, "Beto")
             Assert.Equal({"Ana 0", "Beto 0"}, Grilla(P, Tablero))
-            P.Clic(Tablero.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Salir(P, Tablero)
         End Using
     End Sub
 
@@ -144,27 +146,20 @@ Public Class Juego
             Dim Nuevo = Entrar(P)
             Assert.NotSame(Tablero, Nuevo)
             Assert.True(P.EnPrograma(Nuevo, Function() Nuevo.PictureBox_Jugar.Visible AndAlso Nuevo.DataGridView_Jugadores.Rows.Count = 0))
-            P.Clic(Nuevo.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Salir(P, Nuevo)
         End Using
     End Sub
 
     <Fact>
     Public Sub Salir_TerminaTambienConUnaPreguntaEsperando()
         Using P As New Programa()
-            Dim Tablero = Entrar(P)
-            Preparar(P, Tablero, 1, "Ana")
-            P.Clic(Tablero.PictureBox_Iniciar)
-            Responder(P)
+            Dim Tablero = Iniciar(P, "Ana")
             Responder(P)
             Programa.Esperar(Function() P.EnPrograma(Tablero, Function() Tablero.Label_Timer.Visible))
             P.Clic(Tablero.PictureBox_Salir)
             P.Mensaje(DialogResult.No)
             Assert.True(P.EnPrograma(Tablero, Function() Tablero.Label_Timer.Visible))
-            P.Clic(Tablero.PictureBox_Salir)
-            P.Mensaje(DialogResult.Yes)
-            Assert.True(P.Termina())
+            Salir(P, Tablero)
         End Using
     End Sub
 End Class

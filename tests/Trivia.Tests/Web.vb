@@ -30,27 +30,18 @@ Public Class Web
         IO.File.WriteAllText(IO.Path.Combine(Carpeta, "Trivia.xml"), $"<Trivia><TriviaVersion>{Version}</TriviaVersion><TriviaNovedades>Más preguntas</TriviaNovedades><TriviaArreglos>El reloj</TriviaArreglos></Trivia>")
     End Sub
 
-    Private Shared Sub Salir(P As Programa, Tablero As Global.Trivia.TRIVIA)
-        P.Clic(Tablero.PictureBox_Salir)
-        P.Mensaje(DialogResult.Yes)
-        Assert.True(P.Termina())
-    End Sub
-
     <Theory>
     <InlineData(True, "La información ha sido publicada correctamente")>
     <InlineData(False, "No está en la WEB" & vbCrLf & vbCrLf & "El Puntaje del jugador no pudo ser publicado.")>
     Public Sub Publicar_ElPuntajeDelGanador(Sitio_Arriba As Boolean, Aviso As String)
         If Not Sitio_Arriba Then Sitio.Detener()
         Using P As New Programa()
-            Dim Tablero = Juego.Entrar(P)
-            Juego.Preparar(P, Tablero, 1, "Ana")
-            P.Clic(Tablero.PictureBox_Iniciar)
-            Juego.Responder(P)
+            Dim Tablero = Juego.Iniciar(P, "Ana")
             Juego.Contestar(P, Tablero, True)
             P.Mensaje(DialogResult.Yes)
             Assert.Equal("Formulario de Control para Trivia | Ana" & vbCrLf & vbCrLf & Aviso, P.Mensaje(DialogResult.OK))
             Assert.Equal(If(Sitio_Arriba, String.Join(vbTab, "Ana", 1, 0, 0, 2, Version()) & vbLf, Nothing), If(IO.File.Exists(Registro), IO.File.ReadAllText(Registro), Nothing))
-            Salir(P, Tablero)
+            Juego.Salir(P, Tablero)
         End Using
     End Sub
 
@@ -75,7 +66,7 @@ Public Class Web
             P.Clic(Tablero.ToolStripMenuItem_Actualizar)
             Dim Dias = Math.Round((Date.Today - New Date(2020, 1, 1)).TotalDays)
             Assert.StartsWith($"Formulario de Control para Trivia - {Dias} días | Llevas 7 días o más sin Actualizaciones.", P.Mensaje(DialogResult.No))
-            Salir(P, Tablero)
+            Juego.Salir(P, Tablero)
         End Using
     End Sub
 
@@ -87,7 +78,7 @@ Public Class Web
             Dim Aviso = P.Mensaje(DialogResult.No)
             Assert.StartsWith("Acerca de Trivia | Visita la Página del Programador para tener información Trivia", Aviso)
             Assert.EndsWith("¿Deseas visitar la página del Programador?", Aviso)
-            Salir(P, Tablero)
+            Juego.Salir(P, Tablero)
         End Using
     End Sub
 End Class
