@@ -15,6 +15,7 @@ Public Class TRIVIA
     Public QuestionSeconds As Integer = 0
     Dim TriviaXML = WELCOME.WebsiteSSL & "Trivia.xml"
     Dim DateTime_Today = ""
+    ' The key passed to every TriviaS call, as "-" is passed to TriviaC.F_Regalo.
     Dim Beep_File = "-"
     Dim TriviaQ As New TriviaQ.TriviaQ_DLL
     Dim TriviaC As New TriviaC.TriviaC_DLL
