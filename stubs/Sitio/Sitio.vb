@@ -32,22 +32,16 @@ Public Class Sitio
     Private Sub Atender()
         Try
             Do
-                Dim Cliente = Escucha.AcceptTcpClient()
-                Threading.ThreadPool.QueueUserWorkItem(Sub() Atender(Cliente))
+                Using Cliente = Escucha.AcceptTcpClient(), Flujo = Cliente.GetStream()
+                    Try
+                        Responder(Flujo)
+                    Catch ex As IOException
+                    End Try
+                End Using
             Loop
         Catch ex As SocketException
             ' Detener
         End Try
-    End Sub
-
-    Private Sub Atender(Conexion As TcpClient)
-        Using Cliente = Conexion, Flujo = Cliente.GetStream()
-            Flujo.ReadTimeout = 10000
-            Try
-                Responder(Flujo)
-            Catch ex As IOException
-            End Try
-        End Using
     End Sub
 
     Private Sub Responder(Flujo As NetworkStream)

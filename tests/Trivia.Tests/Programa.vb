@@ -12,7 +12,14 @@ Public Class Programa
 
     Public Sub New(Optional Desde As String = Nothing)
         Environment.CurrentDirectory = If(Desde, Carpeta)
-        Hilo = New Threading.Thread(Sub() Global.Trivia.My.MyProject.Application.Run(New String() {}))
+        Hilo = New Threading.Thread(Sub()
+                                        ' Mono's WindowsFormsSynchronizationContext posts to one control made on the first UI thread of
+                                        ' the process; each run here has a thread of its own, so it gets a control of its own.
+                                        Dim Destino As New Control()
+                                        Destino.CreateControl()
+                                        GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Destino)
+                                        Global.Trivia.My.MyProject.Application.Run(New String() {})
+                                    End Sub)
         Hilo.SetApartmentState(Threading.ApartmentState.STA)
         Hilo.Start()
     End Sub
