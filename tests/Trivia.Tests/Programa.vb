@@ -56,14 +56,17 @@ Public Class Programa
         Return CType(Control.Invoke(Accion), R)
     End Function
 
-    ' Clicks a control with the mouse, on the display the program shows on.
+    ' Clicks a control, or a menu option, with the mouse on the display the program shows on.
     Public Sub Clic(Control As Control)
-        Dim Centro = EnPrograma(Control, Function() Control.PointToScreen(New Point(Control.Width \ 2, Control.Height \ 2)))
-        Process.Start("xdotool", $"mousemove {Centro.X - 1} {Centro.Y} sleep 0.3 mousemove {Centro.X} {Centro.Y} sleep 0.2 click 1").WaitForExit()
+        Clic(Control, New Rectangle(Point.Empty, Control.Size))
     End Sub
 
     Public Sub Clic(Opcion As ToolStripItem)
-        Dim Centro = EnPrograma(Opcion.Owner, Function() Opcion.Owner.PointToScreen(New Point(Opcion.Bounds.X + Opcion.Width \ 2, Opcion.Bounds.Y + Opcion.Height \ 2)))
+        Clic(Opcion.Owner, Opcion.Bounds)
+    End Sub
+
+    Private Sub Clic(Control As Control, Zona As Rectangle)
+        Dim Centro = EnPrograma(Control, Function() Control.PointToScreen(New Point(Zona.X + Zona.Width \ 2, Zona.Y + Zona.Height \ 2)))
         Process.Start("xdotool", $"mousemove {Centro.X - 1} {Centro.Y} sleep 0.3 mousemove {Centro.X} {Centro.Y} sleep 0.2 click 1").WaitForExit()
     End Sub
 
