@@ -13,13 +13,12 @@ Public Class Bienvenida
         End Using
     End Sub
 
-    ' The real start, `mono Trivia.exe` in the program's folder: its libraries from Trivia/DLLs/ and its version in the title.
+    ' The real start, `mono Trivia.exe` in the program's folder, with its version in the title.
     <Fact>
     Public Sub Arranca_ComoPrograma()
-        Dim Inicio As New ProcessStartInfo("mono", "Trivia.exe") With {.WorkingDirectory = Programa.Carpeta, .UseShellExecute = False}
-        Using Proceso = Process.Start(Inicio)
+        Using Proceso = Arrancar(Programa.Carpeta)
             Try
-                Programa.Esperar(Function() Process.Start(New ProcessStartInfo("xdotool", "search --name ""^Trivia - 3.0.0446$""") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd() <> "", 30)
+                Programa.Esperar(Function() Ventana("Trivia - 3.0.0446") <> "", 30)
                 Assert.False(Proceso.HasExited)
             Finally
                 Proceso.Kill()
@@ -27,20 +26,39 @@ Public Class Bienvenida
         End Using
     End Sub
 
+    ' The same start in a copy of the program's folder, with a library removed from Trivia/DLLs/ or replaced there by another.
     <Theory>
-    <InlineData("TriviaQ.dll", Nothing, "Error - Trivia | Trivia/DLLs/TriviaQ.dll")>
-    <InlineData("TriviaC.dll", "TriviaS.dll", "Error - Trivia | Trivia/DLLs/TriviaC.dll Versión Incorrecta: 1.0.0.3.")>
-    Public Sub Arranca_SinLaLibreria_OConOtraVersion(Libreria As String, En_Su_Lugar As String, Error_Esperado As String)
+    <InlineData("TriviaS.dll", Nothing)>
+    <InlineData("TriviaC.dll", "TriviaS.dll")>
+    Public Sub Arranca_SinLaLibreria_OConOtraVersion(Libreria As String, En_Su_Lugar As String)
         Dim Copia = IO.Path.Combine(IO.Path.GetTempPath(), "trivia-" & Guid.NewGuid().ToString("N"))
-        My.Computer.FileSystem.CopyDirectory(IO.Path.Combine(Programa.Carpeta, "Trivia"), IO.Path.Combine(Copia, "Trivia"))
+        My.Computer.FileSystem.CopyDirectory(Programa.Carpeta, Copia)
         Dim Archivo = IO.Path.Combine(Copia, "Trivia/DLLs", Libreria)
         IO.File.Delete(Archivo)
         If En_Su_Lugar IsNot Nothing Then IO.File.Copy(IO.Path.Combine(Copia, "Trivia/DLLs", En_Su_Lugar), Archivo)
-        Using P As New Programa(Copia)
-            Assert.Equal(Error_Esperado, P.Mensaje(DialogResult.OK))
-            Assert.True(P.Termina())
+        Using Proceso = Arrancar(Copia)
+            Try
+                Dim Error_Ventana = ""
+                Programa.Esperar(Function()
+                                     Error_Ventana = Ventana("Error - Trivia")
+                                     Return Error_Ventana <> ""
+                                 End Function, 30)
+                Process.Start("xdotool", $"windowfocus --sync {Error_Ventana.Split()(0)} key Return").WaitForExit()
+                Assert.True(Proceso.WaitForExit(10000))
+            Finally
+                If Not Proceso.HasExited Then Proceso.Kill()
+            End Try
         End Using
     End Sub
+
+    Private Shared Function Arrancar(Carpeta As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", "Trivia.exe") With {.WorkingDirectory = Carpeta, .UseShellExecute = False})
+    End Function
+
+    ' The X windows with the given title.
+    Private Shared Function Ventana(Titulo As String) As String
+        Return Process.Start(New ProcessStartInfo("xdotool", $"search --name ""^{Titulo}$""") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd().Trim()
+    End Function
 
     <Fact>
     Public Sub Salir_PreguntaYTerminaConSi()

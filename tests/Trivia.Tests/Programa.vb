@@ -10,8 +10,8 @@ Public Class Programa
     Public Const Sonido = "/tmp/trivia-sound.raw"
     Private ReadOnly Hilo As Threading.Thread
 
-    Public Sub New(Optional Desde As String = Nothing)
-        Environment.CurrentDirectory = If(Desde, Carpeta)
+    Public Sub New()
+        Environment.CurrentDirectory = Carpeta
         Hilo = New Threading.Thread(Sub()
                                         ' Mono's WindowsFormsSynchronizationContext posts to one control made on the first UI thread of
                                         ' the process; each run here has a thread of its own, so it gets a control of its own.
