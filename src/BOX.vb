@@ -220,7 +220,8 @@ Public Class BOX
             AddHandler webClient.DownloadFileCompleted, AddressOf F_UpdateDownloadCompleted
             webClient.DownloadFileAsync(New System.Uri(EnlaceDescarga & FileDescarga), PathDownload & EXCLUDEN() & FileDescarga)
         Catch ex As Exception
-            'No Action
+            MsgBox(ex.Message)
+            PictureBox_Continuar.Visible = True
         End Try
     End Function
     ' ----------------------------------------------------------------------------------

@@ -437,10 +437,12 @@ Public Class TRIVIA
                 End If
                 DataGridView_Jugadores.ClearSelection()
                 DataGridView_Jugadores.Rows(x).Selected = True
-                ' Correctas and Incorrectas are reset at every turn, so after a turn they hold
-                ' only that turn's counts. These are the values F_Publish sends.
-                DataGridView_Jugadores.Rows(x).Cells("Correctas").Value = 0
-                DataGridView_Jugadores.Rows(x).Cells("Incorrectas").Value = 0
+                ' Correctas and Incorrectas are reset in the first round only, so they count the
+                ' whole game. These are the values F_Publish sends.
+                If i = 1 Then
+                    DataGridView_Jugadores.Rows(x).Cells("Correctas").Value = 0
+                    DataGridView_Jugadores.Rows(x).Cells("Incorrectas").Value = 0
+                End If
                 Label_Jugador.ForeColor = Color.Orange
                 Label_Jugador.Font = New Font(Label_Jugador.Font, FontStyle.Bold)
                 Label_Jugador.Text = DataGridView_Jugadores.Rows(x).Cells("Jugadores").Value.ToString
@@ -449,10 +451,10 @@ Public Class TRIVIA
                 ' T2_Ronda stays 0 when the table is empty. Rows(randomNumber2) needs at least one
                 ' row left.
                 If Me.Tabla2_Preguntas.Rows.Count > 0 Then
-                    T2_Ronda = Me.Tabla2_Preguntas.Rows.Count - 1
+                    T2_Ronda = Me.Tabla2_Preguntas.Rows.Count
                 End If
-                ' Rnd is in [0, 1) and Int truncates, so the index runs from 0 to Count − 2, or is
-                ' 0 with one row left. Example: 5 rows give T2_Ronda = 4 and an index of 0 to 3.
+                ' Rnd is in [0, 1) and Int truncates, so the index runs from 0 to Count − 1.
+                ' Example: 5 rows give T2_Ronda = 5 and an index of 0 to 4.
                 Dim randomNumber2 As Single = Int(T2_Ronda * Rnd() + 0)
 
                 Label_Pregunta.Text = Tabla2_Preguntas.Rows(randomNumber2)("Pregunta")
@@ -958,11 +960,11 @@ Public Class TRIVIA
         Dim Resultado As Boolean = False
         Try
             System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
-            Dim url As String = "http://scores.example/win/Trivia/F_Puntajes.php"
-            Dim body As String = "Jugador=" & FP_Usuario & "&Correctas=" & CInt(FP_Correctas) & "&Incorrectas=" & CInt(FP_Incorrectas) & "&Contrincantes=" & CInt(FP_Contrincantes) & "&Puntaje=" & CInt(FP_Puntaje) & "&Versión=" & FP_Version
+            Dim url As String = "https://scores.example/win/Trivia/F_Puntajes.php"
+            Dim body As String = "Jugador=" & Net.WebUtility.UrlEncode(FP_Usuario) & "&Correctas=" & CInt(FP_Correctas) & "&Incorrectas=" & CInt(FP_Incorrectas) & "&Contrincantes=" & CInt(FP_Contrincantes) & "&Puntaje=" & CInt(FP_Puntaje) & "&" & Net.WebUtility.UrlEncode("Versión") & "=" & Net.WebUtility.UrlEncode(FP_Version)
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
 
-            request.Credentials = System.Net.CredentialCache.DefaultCredentials
+            request.Credentials = Nothing
             ' The User-Agent is fixed text and does not change with the version sent in the body.
             CType(request, System.Net.HttpWebRequest).UserAgent = "Trivia Ver 3.0.0446"
             request.Method = "POST"

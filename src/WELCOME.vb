@@ -88,18 +88,18 @@ Public Class WELCOME
                         If FileVersionInfo.GetVersionInfo(TriviaQ_File).FileVersion = TriviaQ_Version Then
                             If FileVersionInfo.GetVersionInfo(TriviaS_File).FileVersion = TriviaS_Version Then
                                 ' NADA //////////
-                            Else : MsgBox(TriviaS_File & " Versión Incorrecta: " & TriviaS_Version & ".", MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close()
+                            Else : MsgBox(TriviaS_File & " Versión Incorrecta: " & TriviaS_Version & ".", MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close() : Exit Sub
                             End If
-                        Else : MsgBox(TriviaQ_File & " Versión Incorrecta: " & TriviaQ_Version & ".", MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close()
+                        Else : MsgBox(TriviaQ_File & " Versión Incorrecta: " & TriviaQ_Version & ".", MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close() : Exit Sub
                         End If
-                    Else : MsgBox(TriviaC_File & " Versión Incorrecta: " & TriviaC_Version & ".", MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close()
+                    Else : MsgBox(TriviaC_File & " Versión Incorrecta: " & TriviaC_Version & ".", MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close() : Exit Sub
                     End If
 
-                Else : MsgBox(TriviaS_File, MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close()
+                Else : MsgBox(TriviaS_File, MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close() : Exit Sub
                 End If
-            Else : MsgBox(TriviaQ_File, MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close()
+            Else : MsgBox(TriviaQ_File, MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close() : Exit Sub
             End If
-        Else : MsgBox(TriviaC_File, MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close()
+        Else : MsgBox(TriviaC_File, MsgBoxStyle.OkOnly, "Error - " & Title & "") : Me.Close() : Exit Sub
         End If
 
         Questions_Total = TriviaQ.F_TablaPreguntas

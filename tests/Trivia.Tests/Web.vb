@@ -1,9 +1,11 @@
 ' Jobs 6, 9 and 10: publishing a winner's score, Acerca de and Actualizar, against the stand-in site (stubs/Sitio),
-' which the program reaches through TRIVIA_WEBSITE and, for the scores page, through http_proxy.
+' which the program reaches through TRIVIA_WEBSITE and, for the scores page, through http_proxy; Mono trusts the
+' stand-in's certificate from the folder that XDG_CONFIG_HOME names.
 Public Class Web
     Implements IDisposable
 
     Private Const Puerto = 8422
+    Private Shared ReadOnly Certificados As String = IO.Path.Combine(IO.Path.GetTempPath(), "trivia-certificados-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "trivia-sitio-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Registro As String = IO.Path.Combine(Carpeta, "Puntajes.txt")
     Private ReadOnly Sitio As Global.Sitio.Sitio
@@ -11,11 +13,13 @@ Public Class Web
     Shared Sub New()
         Environment.SetEnvironmentVariable("TRIVIA_WEBSITE", $"http://127.0.0.1:{Puerto}/")
         Environment.SetEnvironmentVariable("http_proxy", $"http://127.0.0.1:{Puerto}")
+        Process.Start("bash", $"""{IO.Path.Combine(Programa.Carpeta, "../../../../stubs/Sitio/certificado")}"" ""{Certificados}""").WaitForExit()
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Certificados)
     End Sub
 
     Public Sub New()
         IO.Directory.CreateDirectory(Carpeta)
-        Sitio = New Global.Sitio.Sitio(Puerto, Carpeta, Registro)
+        Sitio = New Global.Sitio.Sitio(Puerto, Carpeta, Registro, IO.Path.Combine(Certificados, "scores.example.pfx"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -41,6 +45,25 @@ Public Class Web
             P.Mensaje(DialogResult.Yes)
             Assert.Equal("Formulario de Control para Trivia | Ana" & vbCrLf & vbCrLf & Aviso, P.Mensaje(DialogResult.OK))
             Assert.Equal(If(Sitio_Arriba, String.Join(vbTab, "Ana", 1, 0, 0, 2, Version()) & vbLf, Nothing), If(IO.File.Exists(Registro), IO.File.ReadAllText(Registro), Nothing))
+            Juego.Salir(P, Tablero)
+        End Using
+    End Sub
+
+    ' Two rounds for a name with "&" and accents: the scores page gets the whole name, the counts of both rounds and
+    ' the version under its own field name.
+    <Fact>
+    Public Sub Publicar_DosRondas_UnNombreConSignos()
+        Using P As New Programa()
+            Dim Tablero = Juego.Entrar(P)
+            Juego.Preparar(P, Tablero, 2, "José & Ana")
+            P.Clic(Tablero.PictureBox_Iniciar)
+            Assert.Equal("Ronda No. 1 de 2 - Trivia", Juego.Responder(P))
+            Juego.Contestar(P, Tablero, True)
+            Assert.Equal("Última 2 de 2 - Trivia", Juego.Responder(P))
+            Juego.Contestar(P, Tablero, False)
+            P.Mensaje(DialogResult.Yes)
+            Assert.EndsWith("La información ha sido publicada correctamente", P.Mensaje(DialogResult.OK))
+            Assert.Equal(String.Join(vbTab, "José & Ana", 1, 1, 0, 1, Version()) & vbLf, IO.File.ReadAllText(Registro))
             Juego.Salir(P, Tablero)
         End Using
     End Sub
