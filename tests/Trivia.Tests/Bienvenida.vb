@@ -43,8 +43,14 @@ Public Class Bienvenida
                                      Error_Ventana = Ventana("Error - Trivia")
                                      Return Error_Ventana <> ""
                                  End Function, 30)
-                Process.Start("xdotool", $"windowfocus --sync {Error_Ventana.Split()(0)} key Return").WaitForExit()
-                Assert.True(Proceso.WaitForExit(10000))
+                ' Enter, again while the message is not yet taking keys; the program then ends.
+                Dim Termina = False
+                For Intento = 1 To 10
+                    Process.Start("xdotool", $"windowfocus --sync {Error_Ventana.Split()(0)} key Return").WaitForExit()
+                    Termina = Proceso.WaitForExit(1000)
+                    If Termina Then Exit For
+                Next
+                Assert.True(Termina)
             Finally
                 If Not Proceso.HasExited Then Proceso.Kill()
             End Try
