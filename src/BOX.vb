@@ -10,7 +10,7 @@ Imports TriviaS
 
 Public Class BOX
 
-    Public Form3_Exit = False
+    Public BOX_Exit = False
 
     ' ------------------------------------------------------------------
     '                   SEGURIDAD - CODIFICACION
@@ -83,9 +83,9 @@ Public Class BOX
     Private TriviaS As New TriviaS_DLL()
 
     ' ------------------------------------------------------------------
-    '                           FORM3_LOAD
+    '                           BOX_LOAD
     ' ------------------------------------------------------------------
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub BOX_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' --------------------------------------------------------------
         'Alinea los controles al centro de la pantalla
@@ -173,7 +173,7 @@ Public Class BOX
         End If
         ' --------------------------------------------------------------
 
-        Form3_Exit = True
+        BOX_Exit = True
 
     End Sub
 
@@ -207,7 +207,7 @@ Public Class BOX
     End Sub
 
     ' ------------------------------------------------------------------
-    '               SUB_DOWNLOAD (FORM3)
+    '               SUB_DOWNLOAD (BOX)
     ' ------------------------------------------------------------------
     Private Function F_Download() As Boolean
         Try

@@ -31,7 +31,7 @@ Public Class TRIVIA
     '6. - Recorremos la tabla Tabla1_Preguntas de TRIVIAQ y llenamos la tabla TABLA2_PREGUNTAS
     '7. - En el Text del TRIVIA colocamos el Title del formulario WELCOME y la Versión del Programa
     '**********************************************************************************************************************************************
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub TRIVIA_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         WELCOME.Close()
         ControlBox = False
         ' / gives a Double, and assigning it to the Integer Top rounds halves to even. Example:
@@ -119,7 +119,7 @@ Public Class TRIVIA
     '**********************************************************************************************************************************************
     'Usamos esta función para hacer que el sistema espere hasta que se provoque un Evento, en este caso, hasta que se cierre el formulario BOX
     '1. - Activamos la variable global Wait_Running con 'True'
-    '2. - Repetimos el ciclo hasta que la variable Form3_Exit del formulario BOX o la variable Wait_Stop tengan un valor verdadero, en ese momento desactivamos la variable Wait_Running y salimos
+    '2. - Repetimos el ciclo hasta que la variable BOX_Exit del formulario BOX o la variable Wait_Stop tengan un valor verdadero, en ese momento desactivamos la variable Wait_Running y salimos
     '3. - En cada ciclo, el programa realiza 10 milisegundos de espera
     '4. - La función APPLICATION.DOEVENTS se utiliza para hacer el programa dinámico en el tiempo de espera
     '**********************************************************************************************************************************************
@@ -127,12 +127,12 @@ Public Class TRIVIA
         Wait_Running = True
         Dim x As Integer = 0
         ' x goes back to 0 at the top of every pass and never gets past 1, so the Until test never
-        ' ends this loop. Only Form3_Exit or Wait_Stop returns control to the caller.
+        ' ends this loop. Only BOX_Exit or Wait_Stop returns control to the caller.
         Do
             x = 0
             ' Wait_Stop is never set back to False in this class. After a restart or exit request,
             ' every later Wait returns at once.
-            If BOX.Form3_Exit = True Or Wait_Stop = True Then
+            If BOX.BOX_Exit = True Or Wait_Stop = True Then
                 Wait_Running = False
                 Exit Sub
             End If
@@ -198,7 +198,7 @@ Public Class TRIVIA
         BOX.Label_Text7.Text = "Insertar CANTIDAD de Jugadores"
         BOX.Label_Text7.Visible = True
         ' The main form is hidden while BOX is shown without being modal. Wait keeps this handler
-        ' paused until BOX.Form3_Exit or Wait_Stop becomes True.
+        ' paused until BOX.BOX_Exit or Wait_Stop becomes True.
         Me.Hide()
         BOX.Show()
         Me.Wait()
@@ -416,7 +416,7 @@ Public Class TRIVIA
     '21. - Si se ha salido del programa, cerramos el Formulario WELCOME y el Formulario Principal
     '22. - Si se ha reiniciado el programa, cerramos el Formulario Principal y llamamos el Formulario WELCOME
     '**********************************************************************************************************************************************
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox_Iniciar.Click
+    Private Sub PictureBox_Iniciar_Click(sender As Object, e As EventArgs) Handles PictureBox_Iniciar.Click
         PictureBox_Iniciar.Capture = False
         TriviaS.F_Beep(Beep_File)
         PictureBox_Iniciar.Visible = False
@@ -694,7 +694,7 @@ Public Class TRIVIA
             Wait_Stop = True
             ' Wait_Running False means no wait loop is on the stack, so the form can close now.
             ' Otherwise only Wait_Stop is raised. The running loop then unwinds, and
-            ' PictureBox1_Click closes the forms at its end.
+            ' PictureBox_Iniciar_Click closes the forms at its end.
             If Wait_Running = False Then
                 WELCOME.Show()
                 Me.Close()
@@ -729,7 +729,7 @@ Public Class TRIVIA
             Salir = True
             Wait_Stop = True
             ' Same rule as the restart handler. While a wait is running, the forms are closed by
-            ' PictureBox1_Click after the loops exit, not here.
+            ' PictureBox_Iniciar_Click after the loops exit, not here.
             If Wait_Running = False Then
                 WELCOME.Close()
                 Me.Close()

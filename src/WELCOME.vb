@@ -68,14 +68,14 @@ Public Class WELCOME
     Private Sub Wait()
         Wait_Running = True : Dim _i As Integer = 0
         Do : _i = 0
-            If BOX.Form3_Exit = True Or Wait_Stop = True Then
+            If BOX.BOX_Exit = True Or Wait_Stop = True Then
                 Wait_Running = False : Exit Sub
             End If
             Threading.Thread.Sleep(10) : Application.DoEvents()
             _i += 1 : If _i > 5 Then Exit Do
         Loop
     End Sub
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub WELCOME_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TriviaS.F_Welcome()
 
         ' COMPROBAR EXISTENCIA E INTEGRIDAD DE DLLs /////////////////////////////////
