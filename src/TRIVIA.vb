@@ -81,26 +81,26 @@ Public Class TRIVIA
     '8. - La propiedad VISIBLE del LABEL_TIMER se DesActiva
     '**********************************************************************************************************************************************
     Private Sub Wait_Pregunta(maxSeconds As Integer)
-        Dim Seconds1 = 0
+        Dim SecondsLeft = 0
         Wait_Running = True
         Label_Timer.Visible = True
         For i As Integer = 0 To (maxSeconds * 100)
             ' The loop runs maxSeconds × 100 steps of about 10 ms each. Math.Round rounds halves
             ' to even. Example: maxSeconds = 20 and i = 1240 give 20 − 12 = 8 seconds left, which
             ' shows in orange.
-            Seconds1 = maxSeconds - Math.Round(i / 100, 0)
+            SecondsLeft = maxSeconds - Math.Round(i / 100, 0)
             ' Colour bands: 5 or fewer seconds is red, 6 to 10 is orange, more than 10 is
             ' green-yellow.
-            If Seconds1 <= 5 Then
+            If SecondsLeft <= 5 Then
                 Label_Timer.ForeColor = Color.Red
             End If
-            If Seconds1 <= 10 And Seconds1 >= 6 Then
+            If SecondsLeft <= 10 And SecondsLeft >= 6 Then
                 Label_Timer.ForeColor = Color.Orange
             End If
-            If Seconds1 > 10 Then
+            If SecondsLeft > 10 Then
                 Label_Timer.ForeColor = Color.GreenYellow
             End If
-            Label_Timer.Text = Seconds1
+            Label_Timer.Text = SecondsLeft
             ' Any checked answer or a stop request ends the wait early. Wait_Running goes back to
             ' False only on this early exit, so a full timeout leaves it True until the next Wait
             ' ends.
@@ -407,7 +407,7 @@ Public Class TRIVIA
     '12. - Cambiamos el Color y el Estilo de la Letra del Label_Jugador       
     '13. - Modificamos el Texto del Label_Jugador y lo hacemos VISIBLE
     '14. - Elegimos de forma Aleatoria una Pregunta de la Tabla2_Preguntas
-    '15. - Creamos objetos de tipo LISTBOX: LISTBOX3 guarda el orden original (la primera es la Correcta) y LISTBOX4 las Respuestas en forma Aleatoria
+    '15. - Creamos objetos de tipo LISTBOX: LISTBOX_ORIGINAL guarda el orden original (la primera es la Correcta) y LISTBOX_ALEATORIA las Respuestas en forma Aleatoria
     '16. - Ejecutamos Wait_Pregunta (Espera tiempo de respuesta por pregunta)
     '17. - Si se contesta la pregunta, evaluamos si es correcta o no para poder sumarle o restarle los Puntos
     '18. - O Si se cae el Tiempo porque no marcaron ninguna, le restamos los Puntos
@@ -447,40 +447,40 @@ Public Class TRIVIA
                 Label_Jugador.Font = New Font(Label_Jugador.Font, FontStyle.Bold)
                 Label_Jugador.Text = DataGridView_Jugadores.Rows(x).Cells("Jugadores").Value.ToString
                 Label_Jugador.Visible = True
-                Dim T2_Ronda As Integer
-                ' T2_Ronda stays 0 when the table is empty. Rows(randomNumber2) needs at least one
+                Dim T2_Filas As Integer
+                ' T2_Filas stays 0 when the table is empty. Rows(randomNumber) needs at least one
                 ' row left.
                 If Me.Tabla2_Preguntas.Rows.Count > 0 Then
-                    T2_Ronda = Me.Tabla2_Preguntas.Rows.Count
+                    T2_Filas = Me.Tabla2_Preguntas.Rows.Count
                 End If
                 ' Rnd is in [0, 1) and Int truncates, so the index runs from 0 to Count − 1.
-                ' Example: 5 rows give T2_Ronda = 5 and an index of 0 to 4.
-                Dim randomNumber2 As Single = Int(T2_Ronda * Rnd() + 0)
+                ' Example: 5 rows give T2_Filas = 5 and an index of 0 to 4.
+                Dim randomNumber As Single = Int(T2_Filas * Rnd() + 0)
 
-                Label_Pregunta.Text = Tabla2_Preguntas.Rows(randomNumber2)("Pregunta")
+                Label_Pregunta.Text = Tabla2_Preguntas.Rows(randomNumber)("Pregunta")
                 Label_Pregunta.Visible = True
-                ' listbox3 keeps the stored order, where item 0 ("Respuesta 1") is the correct
-                ' answer. listbox4 gets the same four texts and is then shuffled.
-                Dim listbox3 As New ListBox
-                listbox3.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 1"))
-                listbox3.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 2"))
-                listbox3.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 3"))
-                listbox3.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 4"))
-                Dim listbox4 As New ListBox
-                listbox4.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 1"))
-                listbox4.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 2"))
-                listbox4.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 3"))
-                listbox4.Items.Add(Tabla2_Preguntas.Rows(randomNumber2)("Respuesta 4"))
+                ' listbox_Original keeps the stored order, where item 0 ("Respuesta 1") is the correct
+                ' answer. listbox_Aleatoria gets the same four texts and is then shuffled.
+                Dim listbox_Original As New ListBox
+                listbox_Original.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 1"))
+                listbox_Original.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 2"))
+                listbox_Original.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 3"))
+                listbox_Original.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 4"))
+                Dim listbox_Aleatoria As New ListBox
+                listbox_Aleatoria.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 1"))
+                listbox_Aleatoria.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 2"))
+                listbox_Aleatoria.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 3"))
+                listbox_Aleatoria.Items.Add(Tabla2_Preguntas.Rows(randomNumber)("Respuesta 4"))
                 Try
                     Dim Loop1 As Integer = 0
                     Dim RandomInt As Integer
                     Dim RandomString As String = ""
                     ' Sorted must stay False. A sorted ListBox would reorder each appended item
                     ' alphabetically and undo the shuffle.
-                    listbox4.Sorted = False
-                    listbox4.BeginUpdate()
+                    listbox_Aleatoria.Sorted = False
+                    listbox_Aleatoria.BeginUpdate()
                     Do
-                        For Loop2 As Integer = 0 To (listbox4.Items.Count - 1)
+                        For Loop2 As Integer = 0 To (listbox_Aleatoria.Items.Count - 1)
                             ' Randomize with no argument reseeds from the system timer on each
                             ' step.
                             Randomize()
@@ -489,19 +489,19 @@ Public Class TRIVIA
                             ' and Rnd = 0.8 give CInt(1.6) = 2, so C moves to the end: A,B,D,C.
                             ' With Loop2 = 0 the first item always moves to the end.
                             RandomInt = CInt(Int(Loop2) * Rnd())
-                            RandomString = CType(listbox4.Items.Item(RandomInt), String)
-                            listbox4.Items.RemoveAt(RandomInt)
-                            listbox4.Items.Add(RandomString)
+                            RandomString = CType(listbox_Aleatoria.Items.Item(RandomInt), String)
+                            listbox_Aleatoria.Items.RemoveAt(RandomInt)
+                            listbox_Aleatoria.Items.Add(RandomString)
                         Next
                         Loop1 = Loop1 + 1
                     Loop Until Loop1 = 3
-                    listbox4.EndUpdate()
+                    listbox_Aleatoria.EndUpdate()
                 Catch ex As Exception
                 End Try
-                CheckBox_Respuesta1.Text = listbox4.Items.Item(0)
-                CheckBox_Respuesta2.Text = listbox4.Items.Item(1)
-                CheckBox_Respuesta3.Text = listbox4.Items.Item(2)
-                CheckBox_Respuesta4.Text = listbox4.Items.Item(3)
+                CheckBox_Respuesta1.Text = listbox_Aleatoria.Items.Item(0)
+                CheckBox_Respuesta2.Text = listbox_Aleatoria.Items.Item(1)
+                CheckBox_Respuesta3.Text = listbox_Aleatoria.Items.Item(2)
+                CheckBox_Respuesta4.Text = listbox_Aleatoria.Items.Item(3)
                 ' The boxes must be cleared before Wait_Pregunta. A box still checked from the
                 ' last question would end the countdown at once.
                 CheckBox_Respuesta1.Checked = False
@@ -533,11 +533,11 @@ Public Class TRIVIA
                 If (Reiniciar = False And Salir = False) Then
                     If respuesta_marcada <> "" Then
                         Try
-                            Dim RandomInt2 As Integer = Int32.Parse(respuesta_marcada)
-                            ' The checked box number 1–4 maps to listbox4 index 0–3. Correctness
+                            Dim RespuestaInt As Integer = Int32.Parse(respuesta_marcada)
+                            ' The checked box number 1–4 maps to listbox_Aleatoria index 0–3. Correctness
                             ' is decided by comparing text with the correct answer, so an answer
                             ' whose text equals the correct one also scores.
-                            If listbox4.Items.Item(RandomInt2 - 1) = listbox3.Items.Item(0) Then
+                            If listbox_Aleatoria.Items.Item(RespuestaInt - 1) = listbox_Original.Items.Item(0) Then
                                 DataGridView_Jugadores.Rows(x).Cells("Puntaje").Value = DataGridView_Jugadores.Rows(x).Cells("Puntaje").Value + 2
                                 BOX.Text = (DataGridView_Jugadores.Rows(x).Cells("Jugadores").Value.ToString) & " responde correctamente - " & WELCOME.Title
                                 BOX.Label_Text0.ForeColor = Color.Orange
@@ -548,7 +548,7 @@ Public Class TRIVIA
                                 BOX.Label_Text1.Text = "Respondió "
                                 BOX.Label_Text1.Visible = True
                                 BOX.Label_Text2.ForeColor = Color.GreenYellow
-                                BOX.Label_Text2.Text = CStr(listbox4.Items.Item(RandomInt2 - 1))
+                                BOX.Label_Text2.Text = CStr(listbox_Aleatoria.Items.Item(RespuestaInt - 1))
                                 BOX.Label_Text2.Visible = True
                                 BOX.PictureBox_Continuar.Visible = True
                                 Me.Hide()
@@ -568,13 +568,13 @@ Public Class TRIVIA
                                 BOX.Label_Text1.Text = "No respondió "
                                 BOX.Label_Text1.Visible = True
                                 BOX.Label_Text2.ForeColor = Color.Red
-                                BOX.Label_Text2.Text = CStr(listbox4.Items.Item(RandomInt2 - 1))
+                                BOX.Label_Text2.Text = CStr(listbox_Aleatoria.Items.Item(RespuestaInt - 1))
                                 BOX.Label_Text2.Visible = True
                                 BOX.Label_Text4.ForeColor = Color.White
                                 BOX.Label_Text4.Text = "Correcta es "
                                 BOX.Label_Text4.Visible = True
                                 BOX.Label_Text5.ForeColor = Color.GreenYellow
-                                BOX.Label_Text5.Text = CStr(listbox3.Items.Item(0))
+                                BOX.Label_Text5.Text = CStr(listbox_Original.Items.Item(0))
                                 BOX.Label_Text5.Visible = True
                                 BOX.PictureBox_Continuar.Visible = True
                                 Me.Hide()
@@ -600,7 +600,7 @@ Public Class TRIVIA
                         BOX.Label_Text3.Text = "Correcta es "
                         BOX.Label_Text3.Visible = True
                         BOX.Label_Text4.ForeColor = Color.GreenYellow
-                        BOX.Label_Text4.Text = CStr(listbox3.Items.Item(0))
+                        BOX.Label_Text4.Text = CStr(listbox_Original.Items.Item(0))
                         BOX.Label_Text4.Visible = True
                         BOX.PictureBox_Continuar.Visible = True
                         Me.Hide()
@@ -614,7 +614,7 @@ Public Class TRIVIA
                 End If
                 ' Removing the asked row keeps it from being drawn again in this game. Each round
                 ' uses Players rows, so a full game uses Questions × Players rows.
-                Tabla2_Preguntas.Rows.Remove(Tabla2_Preguntas.Rows(randomNumber2))
+                Tabla2_Preguntas.Rows.Remove(Tabla2_Preguntas.Rows(randomNumber))
                 If Wait_Stop = True Then
                     Exit For
                 End If
@@ -830,26 +830,26 @@ Public Class TRIVIA
             Dim date1 As Date = DateTime.ParseExact(WELCOME.DateTime_Version, "yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
             Dim date2 As Date = DateTime.ParseExact(DateTime_Today, "yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
 
-            Dim dateFinal2 As New TimeSpan
+            Dim dateDiferencia As New TimeSpan
 
-            dateFinal2 = (date2 - date1) ''Al hacer esta resta me retornará un timeSpan
+            dateDiferencia = (date2 - date1) ''Al hacer esta resta me retornará un timeSpan
             ''Puedo tomar la propiedad TotalDays (Que trae los días totales)
-            If Math.Round(dateFinal2.TotalDays, 0) >= 7 Then
+            If Math.Round(dateDiferencia.TotalDays, 0) >= 7 Then
                 ' When F_Regalo("-") returns True only a notice is shown. Otherwise the user is
                 ' offered the download link.
                 If TriviaC.F_Regalo("-") = True Then
                     MsgBox("¡¡ Han pasado 7 días o más sin Actualizaciones !!" & vbCrLf & vbCrLf & _
-                        "El Sistema operativo (32 ó 64 bits) le solicitará el PERMISO para actualizar la aplicación", MsgBoxStyle.OkOnly, "Formulario de Control para " & WELCOME.Title & " - " & Math.Round(dateFinal2.TotalDays, 0) & " días")
+                        "El Sistema operativo (32 ó 64 bits) le solicitará el PERMISO para actualizar la aplicación", MsgBoxStyle.OkOnly, "Formulario de Control para " & WELCOME.Title & " - " & Math.Round(dateDiferencia.TotalDays, 0) & " días")
                 Else
                     If MsgBox("Llevas 7 días o más sin Actualizaciones." & vbCrLf & vbCrLf & _
                         "El Sistema operativo (32 ó 64 bits) le solicitará el PERMISO para actualizar" & vbCrLf & vbCrLf & _
-                        "Para Actualizarlo Presiona el Botón OK", MsgBoxStyle.YesNo, "Formulario de Control para " & WELCOME.Title & " - " & Math.Round(dateFinal2.TotalDays, 0) & " días") = MsgBoxResult.Yes Then
+                        "Para Actualizarlo Presiona el Botón OK", MsgBoxStyle.YesNo, "Formulario de Control para " & WELCOME.Title & " - " & Math.Round(dateDiferencia.TotalDays, 0) & " días") = MsgBoxResult.Yes Then
                         Process.Start(CStr(BOX.EnlaceDescarga & "Trivia.sfx.exe"))
                     End If
                 End If
             Else
                 MsgBox("Aún no hay Actualizaciones disponibles." & vbCrLf & vbCrLf & _
-                        "El Sistema operativo (32 ó 64 bits) le solicitará el PERMISO para actualizar la aplicación", MsgBoxStyle.OkOnly, "Formulario de Control para " & WELCOME.Title & " - " & Math.Round(dateFinal2.TotalDays, 0) & " días")
+                        "El Sistema operativo (32 ó 64 bits) le solicitará el PERMISO para actualizar la aplicación", MsgBoxStyle.OkOnly, "Formulario de Control para " & WELCOME.Title & " - " & Math.Round(dateDiferencia.TotalDays, 0) & " días")
             End If
 
         End If

@@ -104,11 +104,11 @@ Public Class WELCOME
 
         Questions_Total = TriviaQ.F_TablaPreguntas
         If Questions_Total <> "" Then
-            Dim Questions_Total__ As String = Int32.Parse(Questions_Total) / 25 : Dim Questions_Total_2 = 0 : Dim Questions_Total_3 = "Unknown"
-            If Questions_Total__.Contains(",") Then Questions_Total_2 = Int32.Parse(Split(Questions_Total__, ",")(0)) * 25 : Questions_Total_3 = "Lite"
-            If Questions_Total__.Contains(".") Then Questions_Total_2 = Int32.Parse(Split(Questions_Total__, ".")(0)) * 25 : Questions_Total_3 = "Lite"
-            If Questions_Total_3 = "Unknown" Then Questions_Total_2 = Int32.Parse(Questions_Total__) * 25 - 5
-            Label_Preguntas.Text = "Trivia: " & Questions_Total_2 & " Preguntas activas"
+            Dim Questions_Blocks As String = Int32.Parse(Questions_Total) / 25 : Dim Questions_Active = 0 : Dim Questions_Edition = "Unknown"
+            If Questions_Blocks.Contains(",") Then Questions_Active = Int32.Parse(Split(Questions_Blocks, ",")(0)) * 25 : Questions_Edition = "Lite"
+            If Questions_Blocks.Contains(".") Then Questions_Active = Int32.Parse(Split(Questions_Blocks, ".")(0)) * 25 : Questions_Edition = "Lite"
+            If Questions_Edition = "Unknown" Then Questions_Active = Int32.Parse(Questions_Blocks) * 25 - 5
+            Label_Preguntas.Text = "Trivia: " & Questions_Active & " Preguntas activas"
         Else : Label_Preguntas.Text = "Trivia: No hay base datos"
         End If
 
