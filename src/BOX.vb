@@ -227,10 +227,10 @@ Public Class BOX
     ' ----------------------------------------------------------------------------------
     Private Sub F_UpdateProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         Try
-            Dim BytesIn = Double.Parse(e.BytesReceived.ToString())
-            Dim TotalBytes = Double.Parse(e.TotalBytesToReceive.ToString())
+            Dim BytesIn As Double = e.BytesReceived
+            Dim TotalBytes As Double = e.TotalBytesToReceive
             Dim percentage As Double = BytesIn / TotalBytes * 100
-            ProgressBar_Download.Value = Int32.Parse(Math.Truncate(percentage).ToString())
+            ProgressBar_Download.Value = Math.Truncate(percentage)
         Catch ex As Exception
             'No Action
         End Try

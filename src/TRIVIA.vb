@@ -50,11 +50,11 @@ Public Class TRIVIA
         TriviaQ.F_TablaPreguntas(WELCOME.ProgramaXML)
 
         For Each row As DataRow In Me.TriviaQ.Tabla1_Preguntas.Rows
-            Me.Tabla2_Preguntas.Rows.Add(New Object() {CStr(row.Item(0).ToString()),
-            CStr(row.Item(1).ToString()),
-            CStr(row.Item(2).ToString()),
-            CStr(row.Item(3).ToString()),
-            CStr(row.Item(4).ToString())})
+            Me.Tabla2_Preguntas.Rows.Add(New Object() {row.Item(0).ToString(),
+            row.Item(1).ToString(),
+            row.Item(2).ToString(),
+            row.Item(3).ToString(),
+            row.Item(4).ToString()})
         Next
         ' The same FileVersion text is compared in the update check and sent when publishing.
         Me.Text = WELCOME.Title & " - " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
@@ -241,7 +241,7 @@ Public Class TRIVIA
         BOX.Label_Text6.Text = " - "
         BOX.Label_Text6.Visible = True
         BOX.Label_Text7.ForeColor = Color.BlueViolet
-        BOX.Label_Text7.Text = "Número máximo de Preguntas es:  " & CInt(PlayerQuestions)
+        BOX.Label_Text7.Text = "Número máximo de Preguntas es:  " & PlayerQuestions
         BOX.Label_Text7.Visible = True
 
         Me.Hide()
@@ -279,7 +279,7 @@ Public Class TRIVIA
             BOX.Label_Text0.Text = "Escribe el nombre del Jugador: "
             BOX.Label_Text0.Visible = True
             BOX.Label_Text1.ForeColor = Color.White
-            BOX.Label_Text1.Text = "Jugador No. " & CInt(i)
+            BOX.Label_Text1.Text = "Jugador No. " & i
             BOX.Label_Text1.Visible = True
             BOX.TextBox_Nombre.Visible = True
             Me.Hide()
@@ -312,19 +312,19 @@ Public Class TRIVIA
             ' A single-round game always shows "Ronda No.". With more rounds, the last one is
             ' shown as "Última".
             If FR_T = 1 Then
-                BOX.Text = "Ronda No. " & CInt(FR_A) & " de " & CInt(FR_T) & " - " & WELCOME.Title
+                BOX.Text = "Ronda No. " & FR_A & " de " & FR_T & " - " & WELCOME.Title
             ElseIf FR_A = FR_T Then
-                BOX.Text = "Última " & CInt(FR_A) & " de " & CInt(FR_T) & " - " & WELCOME.Title
+                BOX.Text = "Última " & FR_A & " de " & FR_T & " - " & WELCOME.Title
             Else
-                BOX.Text = "Ronda No. " & CInt(FR_A) & " de " & CInt(FR_T) & " - " & WELCOME.Title
+                BOX.Text = "Ronda No. " & FR_A & " de " & FR_T & " - " & WELCOME.Title
             End If
             BOX.Label_Text0.ForeColor = Color.White
             If FR_T = 1 Then
-                BOX.Label_Text0.Text = "Ronda No. " & CInt(FR_A) & " de " & CInt(FR_T)
+                BOX.Label_Text0.Text = "Ronda No. " & FR_A & " de " & FR_T
             ElseIf FR_A = FR_T Then
-                BOX.Label_Text0.Text = "Última " & CInt(FR_A) & " de " & CInt(FR_T)
+                BOX.Label_Text0.Text = "Última " & FR_A & " de " & FR_T
             Else
-                BOX.Label_Text0.Text = "Ronda No. " & CInt(FR_A) & " de " & CInt(FR_T)
+                BOX.Label_Text0.Text = "Ronda No. " & FR_A & " de " & FR_T
             End If
             BOX.Label_Text0.Visible = True
             BOX.Label_Text1.ForeColor = Color.BlueViolet
@@ -455,7 +455,7 @@ Public Class TRIVIA
                 End If
                 ' Rnd is in [0, 1) and Int truncates, so the index runs from 0 to Count − 1.
                 ' Example: 5 rows give T2_Filas = 5 and an index of 0 to 4.
-                Dim randomNumber As Single = Int(T2_Filas * Rnd() + 0)
+                Dim randomNumber As Single = Int(T2_Filas * Rnd())
 
                 Label_Pregunta.Text = Tabla2_Preguntas.Rows(randomNumber)("Pregunta")
                 Label_Pregunta.Visible = True
@@ -488,7 +488,7 @@ Public Class TRIVIA
                             ' taken out and appended at the end. Example: A,B,C,D with Loop2 = 2
                             ' and Rnd = 0.8 give CInt(1.6) = 2, so C moves to the end: A,B,D,C.
                             ' With Loop2 = 0 the first item always moves to the end.
-                            RandomInt = CInt(Int(Loop2) * Rnd())
+                            RandomInt = CInt(Loop2 * Rnd())
                             RandomString = CType(listbox_Aleatoria.Items.Item(RandomInt), String)
                             listbox_Aleatoria.Items.RemoveAt(RandomInt)
                             listbox_Aleatoria.Items.Add(RandomString)
@@ -798,7 +798,7 @@ Public Class TRIVIA
         If TRIVIA_VER <> "---" And TRIVIA_VER <> "-----" Then
             ' This is exact text equality with the running FileVersion. Any difference, older or
             ' newer, is offered as a new version.
-            If TRIVIA_VER <> FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion.ToString Then
+            If TRIVIA_VER <> FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion Then
                 If (MsgBox("Nueva versión disponible: " & TRIVIA_VER & vbCrLf & _
                            "Novedades: " & TRIVIA_LINES & vbCrLf & _
                            "Arreglos: " & TRIVIA_FIXES & vbCrLf & vbCrLf & _
@@ -923,7 +923,6 @@ Public Class TRIVIA
     '5. - Mostramos un mensaje indicando si se pudo o no publicar el puntaje
     '**********************************************************************************************************************************************
     Private Function F_ScoreColors()
-        Dim Resultado As Object = False
         For Each row As DataGridViewRow In DataGridView_Jugadores.Rows
             ' Cell 1 is the name, 2 is Puntaje, 3 is Correctas and 4 is Incorrectas, with column 0
             ' hidden. Every row that ties with row 0 is highlighted, so several winners can be
@@ -937,7 +936,7 @@ Public Class TRIVIA
                     If (MsgBox(row.Cells(1).Value & vbCrLf & vbCrLf & _
                         "¿Estás de acuerdo en Publicar tu puntaje? Puedes cancelar la acción en cualquier momento.", MsgBoxStyle.YesNo, "Formulario de Control para " & WELCOME.Title & "") = MsgBoxResult.Yes) Then
                         ' The opponent count sent is Players − 1.
-                        If F_Publish(row.Cells(1).Value.ToString, Int32.Parse(row.Cells(3).Value), Int32.Parse(row.Cells(4).Value), (Players - 1), Int32.Parse(row.Cells(2).Value), FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion.ToString) = True Then
+                        If F_Publish(row.Cells(1).Value.ToString, Int32.Parse(row.Cells(3).Value), Int32.Parse(row.Cells(4).Value), (Players - 1), Int32.Parse(row.Cells(2).Value), FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion) = True Then
                             MsgBox(row.Cells(1).Value & vbCrLf & vbCrLf & _
                                    "La información ha sido publicada correctamente", MsgBoxStyle.OkOnly, "Formulario de Control para " & WELCOME.Title & "")
                         Else
@@ -949,7 +948,7 @@ Public Class TRIVIA
                 End If
             End If
         Next
-        Return Resultado
+        Return False
     End Function
 
     '**********************************************************************************************************************************************
@@ -961,7 +960,7 @@ Public Class TRIVIA
         Try
             System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
             Dim url As String = "https://scores.example/win/Trivia/F_Puntajes.php"
-            Dim body As String = "Jugador=" & Net.WebUtility.UrlEncode(FP_Usuario) & "&Correctas=" & CInt(FP_Correctas) & "&Incorrectas=" & CInt(FP_Incorrectas) & "&Contrincantes=" & CInt(FP_Contrincantes) & "&Puntaje=" & CInt(FP_Puntaje) & "&" & Net.WebUtility.UrlEncode("Versión") & "=" & Net.WebUtility.UrlEncode(FP_Version)
+            Dim body As String = "Jugador=" & Net.WebUtility.UrlEncode(FP_Usuario) & "&Correctas=" & FP_Correctas & "&Incorrectas=" & FP_Incorrectas & "&Contrincantes=" & FP_Contrincantes & "&Puntaje=" & FP_Puntaje & "&" & Net.WebUtility.UrlEncode("Versión") & "=" & Net.WebUtility.UrlEncode(FP_Version)
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
 
             request.Credentials = Nothing
